@@ -24,7 +24,7 @@ Public Class Form4
 
     Private Sub lbLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbLink.LinkClicked
         ' The link and Buy button open their pages in the default browser through the shell.
-        System.Diagnostics.Process.Start("http://www.rvlsoft.example")
+        OpenPage("http://www.rvlsoft.example")
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
@@ -32,6 +32,6 @@ Public Class Form4
     End Sub
 
     Private Sub btnBuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuy.Click
-        System.Diagnostics.Process.Start("http://www.rvlsoft.example/norsazo.html")
+        OpenPage("http://www.rvlsoft.example/norsazo.html")
     End Sub
 End Class

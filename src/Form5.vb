@@ -52,6 +52,6 @@ Public Class Form5
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuy.Click
-        System.Diagnostics.Process.Start("http://www.rvlsoft.example/norsazo.html")
+        OpenPage("http://www.rvlsoft.example/norsazo.html")
     End Sub
 End Class
