@@ -1,28 +1,32 @@
-Imports System.Diagnostics
-
 Public Class StartTests
 
+    Function Opened(Of T As Form)() As T
+        For Waited As Integer = 0 To 100
+            Dim Found As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
+            If Found IsNot Nothing AndAlso Found.Visible Then Return Found
+            Threading.Thread.Sleep(100)
+        Next
+        Return Nothing
+    End Function
+
     <Fact>
-    Sub ProgramStartsAtRegistrationWindowAndCountsTrialDown()
-        ' The program itself, as its users start it, on a fresh registry of its own.
-        Dim Registry As String = NewFolder()
-        Dim Info As New ProcessStartInfo("mono", """" & GetType(Form1).Assembly.Location & """") With {.UseShellExecute = False}
-        Info.EnvironmentVariables("MONO_REGISTRY_PATH") = Registry
-        Dim Values As String = Path.Combine(Registry, "Users", ".default", "software", "r101", "values.xml")
-        Using Program As Process = Process.Start(Info)
-            Try
-                Dim Waited As Integer = 0
-                Do Until File.Exists(Values) AndAlso File.ReadAllText(Values).Contains(encodeReg("9")) OrElse Waited > 30000
-                    Threading.Thread.Sleep(200)
-                    Waited += 200
-                Loop
-                Assert.Contains(encodeReg("9"), File.ReadAllText(Values))
-                Threading.Thread.Sleep(1000)
-                Assert.False(Program.HasExited)
-            Finally
-                Program.Kill()
-            End Try
-        End Using
+    Sub ProgramStartsAtRegistrationAndRunsOnInMainWindow()
+        ' The program's own start (My.Application.Run), on a thread of its own.
+        FreshInstall()
+        Dim Program As New Threading.Thread(Sub() NorsaZo.My.MyProject.Application.Run(New String() {}))
+        Program.SetApartmentState(Threading.ApartmentState.STA)
+        Program.Start()
+
+        Dim Registration As Form5 = Opened(Of Form5)()
+        Assert.Equal("Trials left: 9", Registration.Invoke(Function() Registration.lblTrial.Text))
+        Registration.Invoke(Sub() Registration.btnCancel.PerformClick())
+        Dim Main As Form1 = Opened(Of Form1)()
+        Assert.False(Program.Join(500))
+        Assert.Equal("PRITALOR File Shredder 1.0 - Unregistered", Main.Invoke(Function() Main.Text))
+        Assert.True(Registration.IsDisposed)
+
+        Main.Invoke(Sub() Main.Close())
+        Assert.True(Program.Join(10000))
     End Sub
 
     <Fact>
