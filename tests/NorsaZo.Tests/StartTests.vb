@@ -19,6 +19,7 @@ Public Class StartTests
 
         Dim Registration As Form5 = Opened(Of Form5)()
         Assert.Equal("Trials left: 9", Registration.Invoke(Function() Registration.lblTrial.Text))
+        Assert.Equal(6, Registration.Invoke(Function() Registration.lblCustRef.Text.Length))
         Registration.Invoke(Sub() Registration.btnCancel.PerformClick())
         Dim Main As Form1 = Opened(Of Form1)()
         Assert.False(Program.Join(500))
@@ -27,22 +28,6 @@ Public Class StartTests
 
         Main.Invoke(Sub() Main.Close())
         Assert.True(Program.Join(10000))
-    End Sub
-
-    <Fact>
-    Sub ContinueOpensUnregisteredMainWindowAndClosesRegistration()
-        FreshInstall()
-        Dim Registration As Form5 = Forms.Form5
-        Registration.Show()
-        Assert.Equal("Trials left: 9", Registration.lblTrial.Text)
-        Assert.Equal(6, Registration.lblCustRef.Text.Length)
-        Assert.Equal("Continue", Registration.btnCancel.Text)
-
-        Registration.btnCancel.PerformClick()
-
-        Assert.True(Forms.Form1.Visible)
-        Assert.Equal("PRITALOR File Shredder 1.0 - Unregistered", Forms.Form1.Text)
-        Assert.True(Registration.IsDisposed)
     End Sub
 
     <Fact>
