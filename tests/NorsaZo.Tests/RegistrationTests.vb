@@ -38,7 +38,8 @@ Public Class RegistrationTests
             Threading.Thread.Sleep(100)
             Waited += 100
         Loop
-        Assert.Equal({"http://www.rvlsoft.example/norsazo.html", "http://www.rvlsoft.example/norsazo.html", "http://www.rvlsoft.example"}, File.ReadAllLines(Log))
+        ' Each opener runs on its own, so they may finish in any order.
+        Assert.Equal({"http://www.rvlsoft.example", "http://www.rvlsoft.example/norsazo.html", "http://www.rvlsoft.example/norsazo.html"}, File.ReadAllLines(Log).OrderBy(Function(Line) Line))
     End Sub
 
 End Class

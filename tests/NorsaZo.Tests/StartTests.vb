@@ -1,9 +1,19 @@
 Public Class StartTests
 
+    ' The program's visible T, once the program has shown it and waits for input, as a user waits before a click.
     Function Opened(Of T As Form)() As T
         For Waited As Integer = 0 To 100
             Dim Found As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
-            If Found IsNot Nothing AndAlso Found.Visible Then Return Found
+            If Found IsNot Nothing AndAlso Found.Visible Then
+                ' Its message loop raises Idle once the message below and all before it are handled.
+                Dim Idle As New Threading.ManualResetEventSlim()
+                Dim Raised As EventHandler = Sub() Idle.Set()
+                AddHandler Application.Idle, Raised
+                Found.BeginInvoke(New MethodInvoker(Sub() Idle.Reset()))
+                Idle.Wait(10000)
+                RemoveHandler Application.Idle, Raised
+                Return Found
+            End If
             Threading.Thread.Sleep(100)
         Next
         Return Nothing
@@ -15,6 +25,7 @@ Public Class StartTests
         FreshInstall()
         Dim Program As New Threading.Thread(Sub() NorsaZo.My.MyProject.Application.Run(New String() {}))
         Program.SetApartmentState(Threading.ApartmentState.STA)
+        Program.IsBackground = True ' a failing test leaves no window that keeps the runner alive
         Program.Start()
 
         Dim Registration As Form5 = Opened(Of Form5)()
