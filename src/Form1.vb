@@ -354,17 +354,22 @@ Public Class Form1
     End Sub
 
     Sub EraseFile(ByVal Path As String) ' Erase the file
-        ' Value 0 overwrites the file with a short text and deletes it. Values 1 to 12 hand the
-        ' file to PRITALORShredder, which reports back through events. Any other value matches no
-        ' branch, and the file is neither erased nor listed as an error.
+        ' Value 0 overwrites the whole file with a short text, over and over, and deletes it.
+        ' Values 1 to 12 hand the file to PRITALORShredder, which reports back through events. Any
+        ' other value matches no branch, and the file is neither erased nor listed as an error.
         If SETTINGS_AlgorithmUsed = 0 Then ' This is PRITALOR Algorithm
             Try
                 ' Clearing attributes removes read-only, which would otherwise make the write and
                 ' the delete fail.
                 SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal, so it can be deleted
-                ' With append set to False the whole content is replaced, so the file shrinks to
-                ' the length of this text before deletion.
-                My.Computer.FileSystem.WriteAllText(Path, "Deleted by PRITALOR", False) ' Try to delete it
+                ' The text is written over and over the file's own bytes, in place and to its
+                ' full length, so none of the old content is left before deletion.
+                Dim Pattern() As Byte = System.Text.Encoding.ASCII.GetBytes("Deleted by PRITALOR")
+                Using Overwrite As New FileStream(Path, FileMode.Open, FileAccess.Write, FileShare.None)
+                    For Position As Long = 0 To Overwrite.Length - 1 Step Pattern.Length
+                        Overwrite.Write(Pattern, 0, CInt(Math.Min(Pattern.Length, Overwrite.Length - Position)))
+                    Next
+                End Using
                 My.Computer.FileSystem.DeleteFile(Path)
                 Application.DoEvents()
                 ErasedFileCount += 1

@@ -124,7 +124,8 @@ Public Class MainWindowTests
             Dim Written() As Byte = File.ReadAllBytes(Witness)
             Select Case LastPass(Algorithm)
                 Case -2
-                    Assert.Equal("Deleted by PRITALOR", File.ReadAllText(Witness))
+                    ' The text covers the whole length in place, so none of the old bytes stay.
+                    Assert.Equal(String.Concat(Enumerable.Repeat("Deleted by PRITALOR", 158)).Remove(3000), File.ReadAllText(Witness))
                 Case -1
                     Assert.Equal(3000, Written.Length)
                     Assert.True(Written.Distinct().Count() > 100, "algorithm " & Algorithm)
