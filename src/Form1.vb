@@ -166,7 +166,11 @@ Public Class Form1
     ''' EraseFile will be called for.
     ''' </summary>
     Sub GetSubFolderCount(ByVal Path As String) ' Recursive sub folder count
-        Dim objItems() As String = Directory.GetDirectories(Path) ' Get directories
+        Dim objItems() As String = {}
+        Try ' A missing or unreadable folder holds nothing to walk
+            objItems = Directory.GetDirectories(Path) ' Get directories
+        Catch ex As Exception
+        End Try
         Dim Item As String
 
         For Each Item In objItems ' For each sub folder
@@ -179,7 +183,11 @@ Public Class Form1
     End Sub
 
     Sub GetFilesCount(ByVal Path As String) ' Return the number of files
-        Dim objItems() As String = Directory.GetFiles(Path)
+        Dim objItems() As String = {}
+        Try ' A missing or unreadable folder holds nothing to walk
+            objItems = Directory.GetFiles(Path)
+        Catch ex As Exception
+        End Try
         Dim Item As String
 
         For Each Item In objItems ' For each file in folder
@@ -285,7 +293,9 @@ Public Class Form1
         ' Add in list
         Dim FL_Path As New FileInfo(Path)
         FN = FL_Path.Name
-        FS = Int(FL_Path.Length / 100000)
+        ' A file that is gone has no length to show.
+        FS = "N/A"
+        If FL_Path.Exists Then FS = Int(FL_Path.Length / 100000)
         FL = FL_Path.FullName
         With lstFiles
             .Text = FN
@@ -320,7 +330,11 @@ Public Class Form1
     End Sub
 
     Sub GetSubFolder(ByVal Path As String) ' Recursive folder erase
-        Dim objItems() As String = Directory.GetDirectories(Path)
+        Dim objItems() As String = {}
+        Try ' A missing or unreadable folder holds nothing to walk
+            objItems = Directory.GetDirectories(Path)
+        Catch ex As Exception
+        End Try
         Dim Item As String
 
         For Each Item In objItems ' For each sub folder
@@ -344,7 +358,11 @@ Public Class Form1
     End Sub
 
     Sub GetFiles(ByVal Path As String)
-        Dim objItems() As String = Directory.GetFiles(Path)
+        Dim objItems() As String = {}
+        Try ' A missing or unreadable folder holds nothing to walk
+            objItems = Directory.GetFiles(Path)
+        Catch ex As Exception
+        End Try
         Dim Item As String
 
         For Each Item In objItems
@@ -357,152 +375,156 @@ Public Class Form1
         ' Value 0 overwrites the whole file with a short text, over and over, and deletes it.
         ' Values 1 to 12 hand the file to PRITALORShredder, which reports back through events. Any
         ' other value matches no branch, and the file is neither erased nor listed as an error.
-        If SETTINGS_AlgorithmUsed = 0 Then ' This is PRITALOR Algorithm
-            Try
-                ' Clearing attributes removes read-only, which would otherwise make the write and
-                ' the delete fail.
-                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal, so it can be deleted
-                ' The text is written over and over the file's own bytes, in place and to its
-                ' full length, so none of the old content is left before deletion.
-                Dim Pattern() As Byte = System.Text.Encoding.ASCII.GetBytes("Deleted by PRITALOR")
-                Using Overwrite As New FileStream(Path, FileMode.Open, FileAccess.Write, FileShare.None)
-                    For Position As Long = 0 To Overwrite.Length - 1 Step Pattern.Length
-                        Overwrite.Write(Pattern, 0, CInt(Math.Min(Pattern.Length, Overwrite.Length - Position)))
-                    Next
-                End Using
-                My.Computer.FileSystem.DeleteFile(Path)
-                Application.DoEvents()
-                ErasedFileCount += 1
-                Form3.ProgressBarTotal.Value += 1 ' Increment the value in the progress bar
-            Catch ex As Exception ' If there are errors
-                If SETTINGS_CatchErrors = 1 Then ' If catch errors
-                    MsgBox("Error when shredding file: " & Path & vbCrLf & "The process will continue normally !", vbCritical, "PRITALOR File Shredder")
-                End If
-                AddFileInErrorFileList(Path) ' Add the file in error files list
-            End Try
-        ElseIf SETTINGS_AlgorithmUsed = 1 Then ' British HMG IS5 (Base Line)
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            ' A new shredder and a new set of handlers are created for every file. RVLFS only
-            ' keeps the most recent one.
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the  file with british Base Line
-            RVLFS.British_HMG_IS5_Base_Line(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 2 Then ' Russian GOST P50739
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with Russian GOST P50739
-            RVLFS.Russian_GOST_P50739(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 3 Then ' US Air Force 5020
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file
-            RVLFS.US_Air_Force_5020(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 4 Then ' British HMG IS5 (Enhanced)
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with British HMG IS5 Enhanced
-            RVLFS.British_HMG_IS5_Enhanced(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 5 Then ' US DOD 5220.22 M
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with US DOD 5220.22 M
-            RVLFS.US_DOD_5220_22_M(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 6 Then ' US Army AR 380-19
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with US Army AR 380-19
-            RVLFS.US_Army_AR380_19(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 7 Then ' German VSITR
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with German VSITR
-            RVLFS.German_VSITR(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 8 Then ' Canadian RCMP
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with Canadian RCMP
-            RVLFS.Canadian_RCMP_TSSIT_OPS_II(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 9 Then ' US Dod 5220 22
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with US Dod 5220 22
-            RVLFS.USDOD_5220_22_M_E_C_E(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 10 Then ' Bruce Schneier
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with Bruce Schneier
-            RVLFS.Bruce_Schneier(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 11 Then ' Peter Gutmann Lite
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with Peter_Gutmann_Lite
-            RVLFS.Peter_Gutmann_Lite(Path)
-        ElseIf SETTINGS_AlgorithmUsed = 12 Then ' Peter Gutmann
-            SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
-            RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
-            ' Add handlers
-            AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
-            AddHandler RVLFS.Canceled, AddressOf Canceled
-            AddHandler RVLFS.Finish, AddressOf Finish
-            AddHandler RVLFS.Process, AddressOf ShowProcess
-            ' Erase the file with Peter Gutmann
-            RVLFS.Gutmann(Path)
-        End If
+        Try ' A file that can't be reached is listed as an error, whatever the method
+            If SETTINGS_AlgorithmUsed = 0 Then ' This is PRITALOR Algorithm
+                Try
+                    ' Clearing attributes removes read-only, which would otherwise make the write and
+                    ' the delete fail.
+                    SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal, so it can be deleted
+                    ' The text is written over and over the file's own bytes, in place and to its
+                    ' full length, so none of the old content is left before deletion.
+                    Dim Pattern() As Byte = System.Text.Encoding.ASCII.GetBytes("Deleted by PRITALOR")
+                    Using Overwrite As New FileStream(Path, FileMode.Open, FileAccess.Write, FileShare.None)
+                        For Position As Long = 0 To Overwrite.Length - 1 Step Pattern.Length
+                            Overwrite.Write(Pattern, 0, CInt(Math.Min(Pattern.Length, Overwrite.Length - Position)))
+                        Next
+                    End Using
+                    My.Computer.FileSystem.DeleteFile(Path)
+                    Application.DoEvents()
+                    ErasedFileCount += 1
+                    Form3.ProgressBarTotal.Value += 1 ' Increment the value in the progress bar
+                Catch ex As Exception ' If there are errors
+                    If SETTINGS_CatchErrors = 1 Then ' If catch errors
+                        MsgBox("Error when shredding file: " & Path & vbCrLf & "The process will continue normally !", vbCritical, "PRITALOR File Shredder")
+                    End If
+                    AddFileInErrorFileList(Path) ' Add the file in error files list
+                End Try
+            ElseIf SETTINGS_AlgorithmUsed = 1 Then ' British HMG IS5 (Base Line)
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                ' A new shredder and a new set of handlers are created for every file. RVLFS only
+                ' keeps the most recent one.
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the  file with british Base Line
+                RVLFS.British_HMG_IS5_Base_Line(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 2 Then ' Russian GOST P50739
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with Russian GOST P50739
+                RVLFS.Russian_GOST_P50739(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 3 Then ' US Air Force 5020
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file
+                RVLFS.US_Air_Force_5020(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 4 Then ' British HMG IS5 (Enhanced)
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with British HMG IS5 Enhanced
+                RVLFS.British_HMG_IS5_Enhanced(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 5 Then ' US DOD 5220.22 M
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with US DOD 5220.22 M
+                RVLFS.US_DOD_5220_22_M(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 6 Then ' US Army AR 380-19
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with US Army AR 380-19
+                RVLFS.US_Army_AR380_19(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 7 Then ' German VSITR
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with German VSITR
+                RVLFS.German_VSITR(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 8 Then ' Canadian RCMP
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with Canadian RCMP
+                RVLFS.Canadian_RCMP_TSSIT_OPS_II(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 9 Then ' US Dod 5220 22
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with US Dod 5220 22
+                RVLFS.USDOD_5220_22_M_E_C_E(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 10 Then ' Bruce Schneier
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with Bruce Schneier
+                RVLFS.Bruce_Schneier(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 11 Then ' Peter Gutmann Lite
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with Peter_Gutmann_Lite
+                RVLFS.Peter_Gutmann_Lite(Path)
+            ElseIf SETTINGS_AlgorithmUsed = 12 Then ' Peter Gutmann
+                SetAttr(Path, FileAttribute.Normal) ' Set file attribute to normal
+                RVLFS = New PRITALORShredder(Path) ' Instance PRITALORShredder
+                ' Add handlers
+                AddHandler RVLFS.ErrorProcess, AddressOf ErrorProcess
+                AddHandler RVLFS.Canceled, AddressOf Canceled
+                AddHandler RVLFS.Finish, AddressOf Finish
+                AddHandler RVLFS.Process, AddressOf ShowProcess
+                ' Erase the file with Peter Gutmann
+                RVLFS.Gutmann(Path)
+            End If
+        Catch ex As Exception
+            ErrorProcess(Path)
+        End Try
     End Sub
 
     ''' <summary>

@@ -108,6 +108,26 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub ItemsGoneBeforeTheShredStayInTheListForEveryKindOfMethod()
+        Dim Main As Form1 = StartToMainWindow()
+        Dim Folder As String = NewFolder()
+        Dim GoneFile As String = Path.Combine(Folder, "gone")
+        Dim GoneFolder As String = Path.Combine(Folder, "lost")
+        For Each Algorithm As Integer In {0, 1}
+            SETTINGS_AlgorithmUsed = Algorithm
+            Main.ListView1.Items.Add("gone").SubItems.AddRange({"File", "0", GoneFile})
+            Main.ListView1.Items.Add("lost").SubItems.AddRange({"Folder", "N/A", GoneFolder})
+            Main.ListView1.Items.Add("here").SubItems.AddRange({"File", "0", NewFile(Folder, "here")})
+            Dim Messages As List(Of String) = Answering(Sub() Main.cmdShred.PerformClick())
+            Assert.Equal({"Some files/folders could not been deleted. You cand find them in the list. Please verify that this items are not used by any other program and try again.",
+                          "Total files removed: 1 from 2" & vbCrLf & "Total folders removed: 0"}, Messages)
+            Assert.Equal({"gone|File|N/A|" & GoneFile, "lost|Folder|N/A|" & GoneFolder}, Rows(Main.ListView1))
+            Assert.Equal(Cursors.Default, Main.Cursor)
+            Main.ListView1.Items.Clear()
+        Next
+    End Sub
+
+    <Fact>
     Sub EveryAlgorithmOverwritesThenDeletesThroughEraseFile()
         Dim Main As Form1 = StartToMainWindow()
         Dim Folder As String = NewFolder()
