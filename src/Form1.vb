@@ -212,6 +212,7 @@ Public Class Form1
         ErasedFolderCount = 0 ' Reset folder count
         FileCount = 0 ' Reset file count
         Cursor = Cursors.WaitCursor ' Set .waitcursor
+        Enabled = False ' No click may change the list while it is shredded
         GetNumOfFiles() ' Get number of files to be erased
         Form3.Show(Me) ' Show progress form
         ' The bar's Maximum is the planned file count. It only advances on successful erases, so
@@ -223,6 +224,7 @@ Public Class Form1
         Shredfiles() ' Shred
         BringErrorItems() ' Put in listview the error items
         Cursor = Cursors.Default ' Set the default cursor
+        Enabled = True
         Form3.Close() ' Close the form3
         ' Lets the closed progress form repaint before the modal message box blocks the thread.
         Application.DoEvents() ' Harmless DoEvents

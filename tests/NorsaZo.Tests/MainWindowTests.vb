@@ -128,6 +128,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Sub ClicksOnTheListDuringAShredWaitForItsEnd()
+        Dim Main As Form1 = StartToMainWindow()
+        Dim Folder As String = NewFolder()
+        For Each Name As String In {"a", "b"}
+            Main.ListView1.Items.Add(Name).SubItems.AddRange({"File", "0", NewFile(Folder, Name)})
+        Next
+        ' Handled as soon as the running shred lets the window take input.
+        Main.BeginInvoke(Sub() Main.cmdRemoveAll.PerformClick())
+        Dim Messages As List(Of String) = Answering(Sub() Main.cmdShred.PerformClick())
+        Assert.Equal({"Total files removed: 2 from 2" & vbCrLf & "Total folders removed: 0"}, Messages)
+        Assert.Empty(Directory.GetFiles(Folder))
+        Assert.True(Main.cmdRemoveAll.Enabled AndAlso Main.cmdShred.Enabled)
+    End Sub
+
+    <Fact>
     Sub EveryAlgorithmOverwritesThenDeletesThroughEraseFile()
         Dim Main As Form1 = StartToMainWindow()
         Dim Folder As String = NewFolder()
