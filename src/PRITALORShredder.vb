@@ -2735,12 +2735,13 @@ Public Class PRITALORShredder
     Private Sub EscribeBuffer(ByVal Path As String, ByVal Buffer() As Byte)
         'Escribe los datos del buffer desde el Inicio del Archivo
 
+        ' Cleared before the file is opened: a read-only file can't be opened for writing.
+        SetAttr(Path, FileAttribute.Normal)
         fStream = New FileStream(Path, FileMode.Open, FileAccess.Write, FileShare.None)
         ' FileMode.Open requires the file to exist and does not truncate it. Each buffer is
         ' exactly the file length, so every pass replaces every byte and keeps the size.
         ' FileShare.None blocks other handles only while this one pass is written, since the file
         ' is reopened for each pass.
-        SetAttr(Path, FileAttribute.Normal)
 
         'Puntero del Archivo al Inicio del Mismo
         fStream.Seek(0, System.IO.SeekOrigin.Begin)
