@@ -2832,7 +2832,7 @@ Public Class PRITALORShredder
 
     ''' <summary>
     ''' Genera un numero randómico entre Minimo (incluido)
-    ''' y Maximo (excluido).
+    ''' y Maximo (incluido).
     ''' </summary>
     ''' <remarks>
     ''' Los números aleatorios se obtienen de un generador criptográfico.
@@ -2840,13 +2840,13 @@ Public Class PRITALORShredder
     Private Function RandomByte(Optional ByVal Minimo As Byte = 0, Optional ByVal Maximo As Byte = 255) As Byte
 
         Dim Number As Byte
-        Dim Rango As Integer = CInt(Maximo) - CInt(Minimo)
+        Dim Rango As Integer = CInt(Maximo) - CInt(Minimo) + 1
         ' One-element array, because GetBytes fills a whole array and only one byte is needed per
         ' draw.
         Dim Valor(0) As Byte
 
-        ' Maximo is exclusive, so results lie in Minimo to Maximo - 1. When Maximo is not above
-        ' Minimo there is nothing to draw from, and this return also avoids a Mod by zero below.
+        ' Maximo is inclusive, so results lie in Minimo to Maximo. When Maximo is below Minimo
+        ' there is nothing to draw from, and this return also avoids a Mod by zero below.
         If Rango <= 0 Then Return Minimo
 
         'Se descartan los valores que sesgarian la distribucion
@@ -2855,8 +2855,8 @@ Public Class PRITALORShredder
             Generador.GetBytes(Valor)
         Loop While Valor(0) >= Limite
 
-        ' Mod binds tighter than +, so this is Minimo + (Valor(0) Mod Rango). The sum is always
-        ' below Maximo, so CByte cannot overflow.
+        ' Mod binds tighter than +, so this is Minimo + (Valor(0) Mod Rango). The sum is never
+        ' above Maximo, so CByte cannot overflow.
         Number = CByte(Minimo + Valor(0) Mod Rango)
 
         Return Number
