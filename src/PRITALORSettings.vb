@@ -24,7 +24,7 @@ Module PRITALORSettings
 
     ' Same order as the branches of EraseFile.
     Public Alg() As AlgorithmInfo = {
-        NewAlg("PRITALOR", "1 pass: overwrites the file with a short text, then deletes it."),
+        NewAlg("PRITALOR", "1 pass: overwrites the whole file with a short text, over and over, then deletes it."),
         NewAlg("British HMG IS5 (Base Line)", "1 pass: zeros (0)."),
         NewAlg("Russian GOST P50739", "1 pass: random bytes."),
         NewAlg("US Air Force 5020", "3 passes: 0, 255, 170."),
