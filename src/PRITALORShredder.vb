@@ -267,9 +267,8 @@ Public Class PRITALORShredder
             'Array de Bytes
             ReDim ByteArray(fInfo.Length - 1)
 
-            'Cuenta de Bytes Escritos
+            'Variable para Seguimiento del Proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
             'Se Reporta Inicio del Proceso
             RaiseEvent Process(0)
@@ -313,9 +312,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -342,9 +338,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 3 'Pasada 3.
@@ -373,9 +366,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -420,7 +410,6 @@ Public Class PRITALORShredder
 
             'Variable para Seguimiento del Proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
             'Se Reporta Inicio del Proceso
             RaiseEvent Process(0)
@@ -457,9 +446,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -487,9 +473,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
 
                     Case 3 'Pasada 3.
                         '------------------------------
@@ -502,9 +485,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -545,7 +525,6 @@ Public Class PRITALORShredder
             'Array de Bytes
             ReDim ByteArray(fInfo.Length - 1)
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
             'Se Reporta Inicio del Proceso
             RaiseEvent Process(0)
@@ -582,9 +561,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -611,9 +587,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 3 'Pasada 3.
@@ -642,9 +615,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -684,7 +654,6 @@ Public Class PRITALORShredder
 
             'Variable para llevar seguimiento del proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
             'Se Reporta Inicio del Proceso
             RaiseEvent Process(0)
@@ -706,9 +675,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                     Case 2 'Pasada 2.
                         '------------------------------
@@ -737,9 +703,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
 
                     Case 3 'Pasada 3.
                         '------------------------------
@@ -767,9 +730,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -816,7 +776,6 @@ Public Class PRITALORShredder
 
             'Variable para Seguimiento del Proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
 
             'Se Reporta Inicio del Proceso
@@ -855,9 +814,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -884,9 +840,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 3 'Pasada 3.
@@ -916,9 +869,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 4 'Pasada 4.
                         '------------------------------
 
@@ -945,9 +895,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 5 'Pasada 5.
@@ -977,9 +924,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 6 'Pasada 6.
                         '------------------------------
 
@@ -1007,9 +951,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 7 'Pasada 7.
                         '------------------------------
 
@@ -1036,9 +977,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -1082,7 +1020,6 @@ Public Class PRITALORShredder
 
             'Variable para Seguimiento del Proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
 
             'Se Reporta Inicio del Proceso
@@ -1121,9 +1058,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -1150,9 +1084,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 3 'Pasada 3.
@@ -1182,9 +1113,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 4 'Pasada 4.
                         '------------------------------
 
@@ -1211,9 +1139,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 5 'Pasada 5.
@@ -1243,9 +1168,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 6 'Pasada 6.
                         '------------------------------
 
@@ -1273,9 +1195,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     ' The literal 7 passed as Current equals p here, so the progress divisor
                     ' matches the other passes.
                     Case 7 'Pasada 7.
@@ -1289,9 +1208,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -1334,7 +1250,6 @@ Public Class PRITALORShredder
 
             'Variable para llevar seguimiento del proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
 
             'Se Reporta Inicio del Proceso
@@ -1373,9 +1288,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -1403,9 +1315,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
 
                     Case 3 'Pasada 3.
                         '------------------------------
@@ -1419,9 +1328,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 4 'Pasada 4.
                         '------------------------------
 
@@ -1433,9 +1339,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 5 'Pasada 5.
@@ -1465,9 +1368,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 6 'Pasada 6.
                         '------------------------------
 
@@ -1495,9 +1395,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 7 'Pasada 7.
                         '------------------------------
 
@@ -1509,9 +1406,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
@@ -1560,7 +1454,6 @@ Public Class PRITALORShredder
 
             'Variable para llevar seguimiento del proceso
             Dim Process As Byte = 1
-            Dim Count As Long = 0
 
 
             'Se Reporta Inicio del Proceso
@@ -1598,9 +1491,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 2 'Pasada 2.
                         '------------------------------
 
@@ -1628,9 +1518,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
 
                     Case 3 'Pasada 3.
                         '------------------------------
@@ -1644,9 +1531,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 4 'Pasada 4.
                         '------------------------------
 
@@ -1658,9 +1542,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
 
                     Case 5 'Pasada 5.
@@ -1675,9 +1556,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 6 'Pasada 6.
                         '------------------------------
 
@@ -1690,9 +1568,6 @@ Public Class PRITALORShredder
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
 
-                        'Reiniciamos Contador 
-                        Count = 0
-
                     Case 7 'Pasada 7.
                         '------------------------------
 
@@ -1704,9 +1579,6 @@ Public Class PRITALORShredder
 
                         'Nuevo Tamaño para el 
                         ReDim ByteArray(fInfo.Length - 1)
-
-                        'Reiniciamos Contador 
-                        Count = 0
 
                 End Select
 
