@@ -144,7 +144,7 @@ Public Class PRITALORShredder
                 If Abandon = True Then Exit Try
 
                 'Informamos al usuario del Estado del Proceso
-                If CInt(index) = CInt(fInfo.Length / 100 * Process) Then
+                If index = CInt(fInfo.Length / 100 * Process) Then
                     ' Process is raised after it is incremented, so reports run 2, 3, … 100. With
                     ' a 1000-byte file the check fires at index 10, 20, … 990, and the last report
                     ' is 100 at index 990.
@@ -219,7 +219,7 @@ Public Class PRITALORShredder
                 If Abandon = True Then Exit Try
 
                 'Informamos al usuario del Estado del Proceso
-                If CInt(index) = CInt(fInfo.Length / 100 * Process) Then
+                If index = CInt(fInfo.Length / 100 * Process) Then
                     Process += 1
                     RaiseEvent Process(Process)
                 End If
@@ -294,7 +294,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 ' Process carries over from pass to pass, and the divisor 100 / 3
                                 ' * p shrinks the spacing so the counter keeps climbing toward
                                 ' 100. With a 3000-byte file, pass 1 fires every 90 bytes up to
@@ -327,7 +327,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -355,7 +355,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -434,7 +434,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -461,7 +461,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -549,7 +549,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -576,7 +576,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -604,7 +604,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -691,7 +691,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -719,7 +719,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 3 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -802,7 +802,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -829,7 +829,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -857,7 +857,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -884,7 +884,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -912,7 +912,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -939,7 +939,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -966,7 +966,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1046,7 +1046,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1073,7 +1073,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1101,7 +1101,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1128,7 +1128,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1156,7 +1156,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1183,7 +1183,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1276,7 +1276,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1303,7 +1303,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1356,7 +1356,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1383,7 +1383,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1479,7 +1479,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1506,7 +1506,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 7 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1663,7 +1663,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1691,7 +1691,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1738,7 +1738,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1784,7 +1784,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1828,7 +1828,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1857,7 +1857,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1885,7 +1885,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1913,7 +1913,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -1941,7 +1941,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 10 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2052,7 +2052,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2082,7 +2082,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2126,7 +2126,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2177,7 +2177,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2226,7 +2226,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2263,7 +2263,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2301,7 +2301,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2334,7 +2334,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2444,7 +2444,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2489,7 +2489,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2533,7 +2533,7 @@ Public Class PRITALORShredder
                             If Abandon = True Then Exit Try
 
                             'Informamos al usuario del Estado del Proceso
-                            If CInt(index) = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
+                            If index = CInt(fInfo.Length / (100 / 35 * p) * Process) Then
                                 Process += 1
                                 RaiseEvent Process(Process)
                             End If
@@ -2658,7 +2658,7 @@ Public Class PRITALORShredder
             If Abandon = True Then Exit For
 
             'Informamos al usuario del Estado del Proceso
-            If CInt(index) = CInt(fInfo.Length / (100.0 / Total * Current) * A) Then
+            If index = CInt(fInfo.Length / (100.0 / Total * Current) * A) Then
                 A += 1
                 RaiseEvent Process(A)
             End If
