@@ -141,7 +141,7 @@ Public Class Form1
         Form4.ShowDialog()
     End Sub
 
-    Private Sub cmdExit_Click(ByVal seder As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
+    Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         ' Close the application
         End
     End Sub
@@ -569,7 +569,7 @@ Public Class Form1
         Application.DoEvents()
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLogo.Click
+    Private Sub picLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLogo.Click
         ' Start shredding
         If ListView1.Items.Count > 0 Then StartShreddingFiles()
     End Sub

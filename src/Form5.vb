@@ -51,7 +51,7 @@ Public Class Form5
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuy.Click
+    Private Sub btnBuy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuy.Click
         OpenPage("http://www.rvlsoft.example/norsazo.html")
     End Sub
 End Class
