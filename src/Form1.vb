@@ -387,8 +387,10 @@ Public Class Form1
                     ' full length, so none of the old content is left before deletion.
                     Dim Pattern() As Byte = System.Text.Encoding.ASCII.GetBytes("Deleted by PRITALOR")
                     Using Overwrite As New FileStream(Path, FileMode.Open, FileAccess.Write, FileShare.None)
-                        For Position As Long = 0 To Overwrite.Length - 1 Step Pattern.Length
-                            Overwrite.Write(Pattern, 0, CInt(Math.Min(Pattern.Length, Overwrite.Length - Position)))
+                        ' Read once: on Mono each read of Length flushes the stream's buffer.
+                        Dim Length As Long = Overwrite.Length
+                        For Position As Long = 0 To Length - 1 Step Pattern.Length
+                            Overwrite.Write(Pattern, 0, CInt(Math.Min(Pattern.Length, Length - Position)))
                         Next
                     End Using
                     My.Computer.FileSystem.DeleteFile(Path)
